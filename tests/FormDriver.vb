@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' One Form1 at a time: the tests share the display and the service port.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Drives the real Form1 as a user would: on a thread of its own with a message loop, clicking its
 ''' buttons and closing the message boxes it opens.
