@@ -3,6 +3,6 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests
-export Temp="${Temp:-/tmp}" MONO_IOMAP=all
+export Temp="${Temp:-/tmp}" MONO_IOMAP=all PATH="$PWD/stubs/Notepad:$PATH"
 xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
   tests/bin/Debug/net48/garriRen.Tests.dll

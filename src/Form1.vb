@@ -297,7 +297,7 @@ Public Class Form1
             Dim sBody As String = Me.createBody()
             Dim isNotfallTicket As Boolean = Me.cbNotfall.Checked
 
-            Dim TextFilePath As String = desktopFolder & "\obvozoIT_Ticket.txt"
+            Dim TextFilePath As String = IO.Path.Combine(desktopFolder, "obvozoIT_Ticket.txt")
 
             ' This constructor overwrites any earlier file of the same name on the desktop.
             Dim sw As StreamWriter = New StreamWriter(TextFilePath)
@@ -533,7 +533,7 @@ end3:
             Dim Filename As String = Today.Year & "-" & Format(Today.Month, "##00") & "-" & Format(Today.Day, "##00") & "-" & Format(Now.Hour, "##00") & "-" & Format(Now.Minute, "##00") & "-" & Format(Now.Second, "##00")
 
             ' Screenshots are written to %TEMP% and are not deleted by this form.
-            Folder = System.Environment.GetEnvironmentVariable("Temp").ToString() & "\ticket_screenshot-" & Filename & ".jpg"
+            Folder = IO.Path.Combine(System.Environment.GetEnvironmentVariable("Temp").ToString(), "ticket_screenshot-" & Filename & ".jpg")
 
             ' Save screenshot to file
             bmp.Save(Folder, ImageFormat.Jpeg)
@@ -559,6 +559,9 @@ end3:
 
             Dim proc As New Process()
             Dim startInfo As New ProcessStartInfo(filename)
+            ' Mono hands no document to the desktop's opener through shell execute, so on Unix the
+            ' opener is started by name.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then startInfo = New ProcessStartInfo("xdg-open", """" & filename & """")
             startInfo.UseShellExecute = True
             startInfo.WindowStyle = ProcessWindowStyle.Normal
             proc.StartInfo = startInfo
@@ -577,6 +580,7 @@ end3:
 
             Dim proc As New Process()
             Dim startInfo As New ProcessStartInfo(filename)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then startInfo = New ProcessStartInfo("xdg-open", """" & filename & """")
             startInfo.UseShellExecute = True
             startInfo.WindowStyle = ProcessWindowStyle.Normal
             proc.StartInfo = startInfo

@@ -34,6 +34,14 @@ Friend Module FormDriver
         Return form
     End Function
 
+    ''' <summary>Fills the fields the form requires with valid values.</summary>
+    Sub FillRequired(form As Form1)
+        Find(Of TextBox)(form, "tbName").Text = "Jo Tester"
+        Find(Of TextBox)(form, "tbEmail").Text = "jo.tester@example.com"
+        Find(Of TextBox)(form, "tbTelefon").Text = "030 123456-1"
+        Find(Of TextBox)(form, "tbKurzbeschreibung").Text = "Drucker offline"
+    End Sub
+
     Function Find(Of T As Control)(form As Form, name As String) As T
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function

@@ -14,13 +14,6 @@ Public Class SubmitTests
         If Directory.Exists(tickets) Then Directory.Delete(tickets, True)
     End Sub
 
-    Private Shared Sub FillRequired(form As Form1)
-        Find(Of TextBox)(form, "tbName").Text = "Jo Tester"
-        Find(Of TextBox)(form, "tbEmail").Text = "jo.tester@example.com"
-        Find(Of TextBox)(form, "tbTelefon").Text = "030 123456-1"
-        Find(Of TextBox)(form, "tbKurzbeschreibung").Text = "Drucker offline"
-    End Sub
-
     ''' <summary>
     ''' The one ticket the service stored: its ticket.txt, with line ends as LF (Mono's XML reader drops
     ''' the CR of the body's lines), and its folder.
