@@ -12,11 +12,7 @@ Public Module LdapBinding
 
     ''' <summary>Binds the directory entry of an LDAP://dn path; an unknown dn fails as the directory's does.</summary>
     Public Function GetObject(PathName As String) As Object
-        Const prefix As String = "LDAP://"
-        If Not PathName.StartsWith(prefix, StringComparison.OrdinalIgnoreCase) Then
-            Throw New COMException("Invalid directory pathname.", &H80005000)
-        End If
-        Dim dn As String = PathName.Substring(prefix.Length)
+        Dim dn As String = PathName.Substring("LDAP://".Length)
         For Each entry As DirectoryEntry In DirectoryEntry.ReadAll()
             If String.Equals(entry.DistinguishedName, dn, StringComparison.OrdinalIgnoreCase) Then Return entry
         Next
@@ -47,7 +43,7 @@ Public Class DirectoryEntry
 
     Private ReadOnly attributes As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
-    Public ReadOnly Property DistinguishedName As String
+    Friend ReadOnly Property DistinguishedName As String
         Get
             Return Attribute("dn")
         End Get
