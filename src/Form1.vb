@@ -53,24 +53,30 @@ Public Class Form1
             Dim tickethandler As Imsit_supporttoolTicketParameters = New Imsit_supporttoolTicketParameters
             Dim ticketrequest As SendTicketRequest = New SendTicketRequest
 
-            ' Add attachment-files to List(of ...)
-            For Each sFile As String In Me.lstDateien.Items
-                Dim ft As New Imsit_supporttoolFileTransferRequest
-                ' FileName carries the full local path exactly as listed.
-                ft.FileName = sFile
-                ' Files are read whole at submit time, not when added. A file moved since then
-                ' makes this call throw before the Try below is reached.
-                ft.Content = File.ReadAllBytes(sFile)
-                attachmentList.Add(ft)
-            Next
+            Try
+                ' Add attachment-files to List(of ...)
+                For Each sFile As String In Me.lstDateien.Items
+                    Dim ft As New Imsit_supporttoolFileTransferRequest
+                    ' FileName carries the full local path exactly as listed.
+                    ft.FileName = sFile
+                    ' Files are read whole at submit time, not when added. A file moved, deleted
+                    ' or locked since then shows the error below, and nothing is sent.
+                    ft.Content = File.ReadAllBytes(sFile)
+                    attachmentList.Add(ft)
+                Next
 
-            ' Add Screenshots-files to List (of ...)
-            For Each sFile As String In Me.lstScreenshots.Items
-                Dim ft As New Imsit_supporttoolFileTransferRequest
-                ft.FileName = sFile
-                ft.Content = File.ReadAllBytes(sFile)
-                screenshotList.Add(ft)
-            Next
+                ' Add Screenshots-files to List (of ...)
+                For Each sFile As String In Me.lstScreenshots.Items
+                    Dim ft As New Imsit_supporttoolFileTransferRequest
+                    ft.FileName = sFile
+                    ft.Content = File.ReadAllBytes(sFile)
+                    screenshotList.Add(ft)
+                Next
+            Catch ex As Exception
+                MsgBox("Beim Erstellen des Tickets ist leider ein Fehler aufgetreten." + vbCrLf + "Fehlermeldung: " & ex.Message)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End Try
 
             ' Prepare Ticket handling
             ticketrequest.Ticket = tickethandler
@@ -103,9 +109,10 @@ Public Class Form1
                 MsgBox("Beim Erstellen des Tickets ist leider ein Fehler aufgetreten." + vbCrLf + "Fehlermeldung: " & sTicketState)
             End If
 
-            ' wsClient stays Nothing if its constructor threw, so this check guards the Close.
+            ' wsClient stays Nothing if its constructor threw, so this check guards the Close. A failed
+            ' call can leave the client faulted, where Close throws and only Abort releases it.
             If wsClient IsNot Nothing Then
-                wsClient.Close()
+                If wsClient.State = CommunicationState.Faulted Then wsClient.Abort() Else wsClient.Close()
             End If
 
             Me.Cursor = Cursors.Default
@@ -285,7 +292,7 @@ Public Class Form1
     ''' is a Static local in an instance method, it is built once per form instance.
     ''' </summary>
     Public Function IsEmail(ByVal email As String) As Boolean
-        Static emailExpression As New Regex("^[_a-z0-9-]+(.[a-z0-9-]+)*@[a-z0-9-]+(.[a-z0-9-]+)*(.[a-z]{2,4})$")
+        Static emailExpression As New Regex("^[_a-z0-9+-]+(\.[_a-z0-9+-]+)*@[a-z0-9-]+(\.[a-z0-9-]+)*(\.[a-z]{2,})$")
         Return emailExpression.IsMatch(email.ToLower())
     End Function
 
@@ -524,7 +531,7 @@ end3:
             ' 24 bits without alpha, which suits the JPEG it is saved as.
             Dim bmp As New Bitmap(screenSize.Width, screenSize.Height, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
             Using g As Graphics = Graphics.FromImage(bmp)
-                g.CopyFromScreen(0, 0, 0, 0, New Size(screenSize.Width, screenSize.Height))
+                g.CopyFromScreen(screenSize.Left, screenSize.Top, 0, 0, New Size(screenSize.Width, screenSize.Height))
             End Using
 
             Dim Folder As String
@@ -565,7 +572,12 @@ end3:
             startInfo.UseShellExecute = True
             startInfo.WindowStyle = ProcessWindowStyle.Normal
             proc.StartInfo = startInfo
-            proc.Start()
+            ' A listed file that was moved or deleted since shows the error instead of ending the tool.
+            Try
+                proc.Start()
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
         End If
     End Sub
 
@@ -584,7 +596,12 @@ end3:
             startInfo.UseShellExecute = True
             startInfo.WindowStyle = ProcessWindowStyle.Normal
             proc.StartInfo = startInfo
-            proc.Start()
+            ' A listed file that was moved or deleted since shows the error instead of ending the tool.
+            Try
+                proc.Start()
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
 
         End If
 

@@ -37,7 +37,7 @@ Friend Module FormDriver
     ''' <summary>Fills the fields the form requires with valid values.</summary>
     Sub FillRequired(form As Form1)
         Find(Of TextBox)(form, "tbName").Text = "Jo Tester"
-        Find(Of TextBox)(form, "tbEmail").Text = "jo.tester@example.com"
+        Find(Of TextBox)(form, "tbEmail").Text = "jo.tester+it@example.support"
         Find(Of TextBox)(form, "tbTelefon").Text = "030 123456-1"
         Find(Of TextBox)(form, "tbKurzbeschreibung").Text = "Drucker offline"
     End Sub

@@ -39,7 +39,7 @@ Public Class SubmitTests
                    End Sub)
         Dim folder As String = Nothing
         Dim ticket As String = StoredTicket(folder)
-        Assert.Contains("Sender: jo.tester@example.com" & vbLf, ticket)
+        Assert.Contains("Sender: jo.tester+it@example.support" & vbLf, ticket)
         Assert.Contains("Subject: Jo Tester: Drucker offline - Rechner: " & Dns.GetHostName() & vbLf, ticket)
         Assert.Contains("  Name:            Jo Tester" & vbLf, ticket)
         Assert.Contains("  Telefon:         030 123456-1" & vbLf, ticket)
@@ -76,10 +76,27 @@ Public Class SubmitTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AttachmentGoneBeforeSubmitShowsTheErrorAndSendsNothing()
+        host = SupportService.TicketService.Open(tickets)
+        OnUiThread(Sub()
+                       Using form As Form1 = ShowForm()
+                           FillRequired(form)
+                           Find(Of ListBox)(form, "lstDateien").Items.Add(Path.Combine(Path.GetTempPath(), "garriRen-gone-" & Guid.NewGuid().ToString("N") & ".txt"))
+                           Dim messages As List(Of String) = ClickThroughMessages(form, "Button1")
+                           Assert.StartsWith("Beim Erstellen des Tickets ist leider ein Fehler aufgetreten.", messages.Single())
+                           Assert.True(form.Visible)
+                           Assert.Equal(Cursors.Default, form.Cursor)
+                       End Using
+                   End Sub)
+        Assert.False(Directory.Exists(tickets) AndAlso Directory.GetDirectories(tickets).Any())
+    End Sub
+
     <Theory>
     <InlineData("tbName", " ", 1, "Bitte geben Sie Ihren Namen")>
     <InlineData("tbEmail", "", 1, "Bitte geben Sie eine E-Mail-Adresse")>
     <InlineData("tbEmail", "jo.tester(at)example.com", 1, "Die E-Mail-Adresse scheint nicht im richtigen Format")>
+    <InlineData("tbEmail", "jo.tester@example", 1, "Die E-Mail-Adresse scheint nicht im richtigen Format")>
     <InlineData("tbTelefon", "", 1, "Bitte geben Sie Ihre Telefonnummer")>
     <InlineData("tbKurzbeschreibung", "12345", 2, "Bitte geben Sie eine Kurzbeschreibung")>
     Public Sub InvalidFieldSelectsItsPageAndSendsNothing(field As String, value As String, page As Integer, message As String)
