@@ -2,8 +2,8 @@ Public Class Toolbox
 
     Public Shared Sub WriteAndOpenInNotepad(pContent As String)
 
-        ' GetTempFileName already creates an empty file; appending .txt gives a second, new path.
-        Dim fileName As String = IO.Path.GetTempFileName & ".txt"
+        ' A random name in the temp folder; unlike GetTempFileName it leaves no empty file behind.
+        Dim fileName As String = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName & ".txt")
 
         IO.File.WriteAllText(fileName, pContent, System.Text.Encoding.Default)
 
