@@ -302,7 +302,6 @@ Public Class Form1
             Dim desktopFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
             Dim sSubject As String = Me.createSubject()
             Dim sBody As String = Me.createBody()
-            Dim isNotfallTicket As Boolean = Me.cbNotfall.Checked
 
             Dim TextFilePath As String = IO.Path.Combine(desktopFolder, "obvozoIT_Ticket.txt")
 
@@ -331,8 +330,8 @@ Public Class Form1
     Private Sub presetTextBoxes()
 
         ' Get system-related informations
-        Dim strMac As String = ""
-        Dim strComputername As String = Dns.GetHostName.ToString
+        Dim strIPAddresses As String = ""
+        Dim strComputername As String = Dns.GetHostName
         Dim sUsername As String = Environment.UserName
         Dim strUsername As String = Me.getFullUserName()
         Dim strCompany As String = Me.getCompany()
@@ -341,11 +340,10 @@ Public Class Form1
         ' USERDNSDOMAIN is unset on machines outside a domain, leaving the box empty.
         Dim strDomain As String = Environment.GetEnvironmentVariable("userdnsdomain")
         For i As Integer = 0 To Dns.GetHostEntry(Dns.GetHostName).AddressList.Length - 1
-            Dim IPv6 As String = Dns.GetHostEntry(Dns.GetHostName).AddressList.GetValue(i).ToString
-            If strMac.Length = 0 Then
-                strMac = Dns.GetHostEntry(Dns.GetHostName).AddressList.GetValue(i).ToString
+            If strIPAddresses.Length = 0 Then
+                strIPAddresses = Dns.GetHostEntry(Dns.GetHostName).AddressList.GetValue(i).ToString
             Else
-                strMac = strMac & ", " & Dns.GetHostEntry(Dns.GetHostName).AddressList.GetValue(i).ToString
+                strIPAddresses = strIPAddresses & ", " & Dns.GetHostEntry(Dns.GetHostName).AddressList.GetValue(i).ToString
             End If
         Next i
 
@@ -353,7 +351,7 @@ Public Class Form1
         Me.tbComputername.Text = strComputername
         Me.tbDomäne.Text = strDomain
         Me.tbUsername.Text = sUsername
-        Me.tbIP.Text = strMac
+        Me.tbIP.Text = strIPAddresses
         Me.tbName.Text = strUsername
         Me.tbEmail.Text = strEmail
         Me.tbFirma.Text = strCompany
@@ -523,9 +521,6 @@ end3:
                 ' Only AllScreens(1) is merged with the primary bounds; further screens lie
                 ' outside the bitmap.
                 screenSize = Rectangle.Union(screenSize, c.Bounds)
-                If c.Bounds.Left < 0 Then
-                    Dim test = c.Bounds.Left
-                End If
             End If
 
             ' 24 bits without alpha, which suits the JPEG it is saved as.
@@ -534,16 +529,16 @@ end3:
                 g.CopyFromScreen(screenSize.Left, screenSize.Top, 0, 0, New Size(screenSize.Width, screenSize.Height))
             End Using
 
-            Dim Folder As String
+            Dim ScreenshotPath As String
             ' Gives YYYY-MM-DD-hh-mm-ss. Two captures in the same second get the same name, and
             ' the later one overwrites the earlier.
             Dim Filename As String = Today.Year & "-" & Format(Today.Month, "##00") & "-" & Format(Today.Day, "##00") & "-" & Format(Now.Hour, "##00") & "-" & Format(Now.Minute, "##00") & "-" & Format(Now.Second, "##00")
 
             ' Screenshots are written to %TEMP% and are not deleted by this form.
-            Folder = IO.Path.Combine(System.Environment.GetEnvironmentVariable("Temp").ToString(), "ticket_screenshot-" & Filename & ".jpg")
+            ScreenshotPath = IO.Path.Combine(System.Environment.GetEnvironmentVariable("Temp"), "ticket_screenshot-" & Filename & ".jpg")
 
             ' Save screenshot to file
-            bmp.Save(Folder, ImageFormat.Jpeg)
+            bmp.Save(ScreenshotPath, ImageFormat.Jpeg)
 
             ' In the clipboard speichern
             Clipboard.SetImage(bmp.Clone())
@@ -553,7 +548,7 @@ end3:
             bmp.Dispose()
 
             ' The stored full path is what submit reads and what a double-click opens.
-            Me.lstScreenshots.Items.Add(Folder)
+            Me.lstScreenshots.Items.Add(ScreenshotPath)
             Me.cmdDeleteScreenshot.Enabled = (Me.lstScreenshots.Items.Count > 0)
 
         End If
